@@ -28,6 +28,7 @@ Public MustInherit Class FormTest
             If f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
                 Messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Answer
+                Exit For
             End If
         Next
     End Sub
