@@ -52,6 +52,7 @@ Public Class Form1
             If FontSizeData Is Nothing Then
                 ListBox1.Font = New Font(FontData, 14, FontStyle.Bold)
             End If
+            RegistryCheck.Close()
         End If
         ' TextBox1 is hidden and holds the current LocalMachine path. It always ends in a
         ' backslash, so handlers append the selected name directly.
@@ -60,6 +61,7 @@ Public Class Form1
         ' The root key must exist; if OpenSubKey returns Nothing, GetSubKeyNames throws.
         Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
         Dim SelPathName As String() = SelPath.GetSubKeyNames()
+        SelPath.Close()
         For Each A As String In SelPathName
             ListBox1.Items.Add(A)
         Next A
@@ -89,6 +91,7 @@ Public Class Form1
                 ListBox1.Items.Clear()
                 Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
                 Dim SelPathName As String() = SelPath.GetSubKeyNames()
+                SelPath.Close()
                 For Each A As String In SelPathName
                     ListBox1.Items.Add(A)
                     ' Removing inside the loop gives the same final list as removing after it.
@@ -108,6 +111,7 @@ Public Class Form1
         ListBox1.Items.Clear()
         Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
         Dim SelPathName As String() = SelPath.GetSubKeyNames()
+        SelPath.Close()
         For Each A As String In SelPathName
             ListBox1.Items.Add(A)
             ListBox1.Items.Remove("Display")
@@ -160,6 +164,7 @@ Public Class Form1
                     Form2.ComboBox1.Text = "下"
                 End If
                 SocBefSel.Close()
+                befsel.Close()
                 ' The Command key exists at this point, so CreateSubKey opens it writable rather
                 ' than creating it.
                 befsel = Registry.LocalMachine.CreateSubKey(SelData)
@@ -194,6 +199,7 @@ Public Class Form1
                 Dim aftSocIconName As String = aftSocBefSel.GetValue("Icon", "")
                 Dim aftSocPositionName As String = aftSocBefSel.GetValue("Position", "")
                 Dim aftSocMUIVerbName As String = aftSocBefSel.GetValue("MUIVerb", "")
+                aftSocBefSel.Close()
 
                 Form5.Show()
                 ' CheckBox1 is hidden only when Form5 is opened for editing; the ツリー型 menu path
@@ -220,6 +226,7 @@ Public Class Form1
                 Form5.Label4.Text = JSocSelData
                 Me.Enabled = False
             End If
+            aftBefSel.Close()
         End If
         ' The error is shown only when an item is selected but has neither a Command nor a shell
         ' subkey.
@@ -242,6 +249,7 @@ Public Class Form1
             Dim sel As RegistryKey = Registry.LocalMachine.OpenSubKey(selcom, True)
             If sel IsNot Nothing Then
                 Dim Items() As String = sel.GetSubKeyNames()
+                sel.Close()
                 ' This pushes onto ListBox2 before ListBox1 is cleared, because ListBox1.Text is
                 ' the selected name and reads as empty once the list is cleared.
                 ListBox2.Items.Add(ListBox1.Text & "\" & "shell\")
@@ -271,6 +279,7 @@ Public Class Form1
         ListBox1.Items.Clear()
         Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
         Dim SelPathName As String() = SelPath.GetSubKeyNames()
+        SelPath.Close()
         For Each A As String In SelPathName
             ListBox1.Items.Add(A)
         Next A
@@ -315,6 +324,7 @@ Public Class Form1
         Next
         Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
         Dim SchSelPathName As String() = SelPath.GetSubKeyNames()
+        SelPath.Close()
         ListBox1.Items.Clear()
         For Each A As String In SchSelPathName
             ListBox1.Items.Add(A)
@@ -345,6 +355,7 @@ Public Class Form1
             Dim sel As RegistryKey = Registry.LocalMachine.OpenSubKey(selcom, True)
             If sel IsNot Nothing Then
                 Dim Items() As String = sel.GetSubKeyNames()
+                sel.Close()
                 ListBox2.Items.Add(ListBox1.Text & "\" & "shell\")
                 ListBox1.Items.Clear()
                 For Each A As String In Items
@@ -385,6 +396,7 @@ Public Class Form1
                             Form2.ComboBox1.Text = "下"
                         End If
                         SocBefSel.Close()
+                        befsel.Close()
                         befsel = Registry.LocalMachine.CreateSubKey(SelData)
                         Dim iti As String = befsel.GetValue("", "")
                         Dim kore As String = befsel.GetValue("DelegateExecute", "")
@@ -422,6 +434,7 @@ Public Class Form1
             Next
             Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
             Dim SchSelPathName As String() = SelPath.GetSubKeyNames()
+            SelPath.Close()
             ListBox1.Items.Clear()
             For Each A As String In SchSelPathName
                 ListBox1.Items.Add(A)
@@ -442,6 +455,7 @@ Public Class Form1
             Dim sel As RegistryKey = Registry.LocalMachine.OpenSubKey(selcom, True)
             If sel IsNot Nothing Then
                 Dim Items() As String = sel.GetSubKeyNames()
+                sel.Close()
                 ListBox2.Items.Add(ListBox1.Text & "\" & "shell\")
                 ListBox1.Items.Clear()
                 For Each A As String In Items
@@ -482,6 +496,7 @@ Public Class Form1
                             Form2.ComboBox1.Text = "下"
                         End If
                         SocBefSel.Close()
+                        befsel.Close()
                         befsel = Registry.LocalMachine.CreateSubKey(SelData)
                         Dim iti As String = befsel.GetValue("", "")
                         Dim kore As String = befsel.GetValue("DelegateExecute", "")
@@ -506,6 +521,7 @@ Public Class Form1
                 ListBox1.Items.Clear()
                 Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
                 Dim SelPathName As String() = SelPath.GetSubKeyNames()
+                SelPath.Close()
                 For Each A As String In SelPathName
                     ListBox1.Items.Add(A)
                     ListBox1.Items.Remove("Display")
