@@ -164,13 +164,13 @@ Public Class Form1
                     Form2.ComboBox1.Text = "下"
                 End If
                 SocBefSel.Close()
-                befsel.Close()
+                BefSel.Close()
                 ' The Command key exists at this point, so CreateSubKey opens it writable rather
                 ' than creating it.
-                befsel = Registry.LocalMachine.CreateSubKey(SelData)
+                BefSel = Registry.LocalMachine.CreateSubKey(SelData)
                 ' The empty name reads the key's default value.
-                Dim iti As String = befsel.GetValue("", "")
-                Dim kore As String = befsel.GetValue("DelegateExecute", "")
+                Dim iti As String = BefSel.GetValue("", "")
+                Dim kore As String = BefSel.GetValue("DelegateExecute", "")
                 ' TextBox3 shows the default value when only it is set, or DelegateExecute when
                 ' only that is set. When both are non-empty, no branch matches and TextBox3 keeps
                 ' whatever it held before.
@@ -181,7 +181,7 @@ Public Class Form1
                 ElseIf iti Is "" And kore Is "" Then
                     Form2.TextBox3.Text = ""
                 End If
-                befsel.Close()
+                BefSel.Close()
                 ' This form is disabled after the editor is filled; no code in this form
                 ' re-enables it.
                 Me.Enabled = False
@@ -396,10 +396,10 @@ Public Class Form1
                             Form2.ComboBox1.Text = "下"
                         End If
                         SocBefSel.Close()
-                        befsel.Close()
-                        befsel = Registry.LocalMachine.CreateSubKey(SelData)
-                        Dim iti As String = befsel.GetValue("", "")
-                        Dim kore As String = befsel.GetValue("DelegateExecute", "")
+                        BefSel.Close()
+                        BefSel = Registry.LocalMachine.CreateSubKey(SelData)
+                        Dim iti As String = BefSel.GetValue("", "")
+                        Dim kore As String = BefSel.GetValue("DelegateExecute", "")
                         If Not iti Is "" And kore Is "" Then
                             Form2.TextBox3.Text = iti
                         ElseIf (Not kore Is Nothing And iti Is "") Then
@@ -407,7 +407,7 @@ Public Class Form1
                         ElseIf iti Is "" And kore Is "" Then
                             Form2.TextBox3.Text = ""
                         End If
-                        befsel.Close()
+                        BefSel.Close()
                         Me.Enabled = False
                     End If
                 End If
@@ -496,10 +496,10 @@ Public Class Form1
                             Form2.ComboBox1.Text = "下"
                         End If
                         SocBefSel.Close()
-                        befsel.Close()
-                        befsel = Registry.LocalMachine.CreateSubKey(SelData)
-                        Dim iti As String = befsel.GetValue("", "")
-                        Dim kore As String = befsel.GetValue("DelegateExecute", "")
+                        BefSel.Close()
+                        BefSel = Registry.LocalMachine.CreateSubKey(SelData)
+                        Dim iti As String = BefSel.GetValue("", "")
+                        Dim kore As String = BefSel.GetValue("DelegateExecute", "")
                         If Not iti Is "" And kore Is "" Then
                             Form2.TextBox3.Text = iti
                         ElseIf (Not kore Is Nothing And iti Is "") Then
@@ -507,7 +507,7 @@ Public Class Form1
                         ElseIf iti Is "" And kore Is "" Then
                             Form2.TextBox3.Text = ""
                         End If
-                        befsel.Close()
+                        BefSel.Close()
                         Me.Enabled = False
                     End If
                 End If
