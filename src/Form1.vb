@@ -308,14 +308,12 @@ Public Class Form1
     Private Sub 一つ戻るToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 一つ戻るToolStripMenuItem.Click
         ' At the top level the count is 0, so the index becomes -1, nothing is removed, the loop
         ' below runs zero times, and the root is simply reloaded.
-        Dim sez As String = ListBox2.Items.Count - 1
-        ListBox2.SelectedIndex = CInt(sez)
+        ListBox2.SelectedIndex = ListBox2.Items.Count - 1
         ListBox2.Items.Remove(ListBox2.Text)
-        Dim sezv As String = ListBox2.Items.Count - 1
         ' ListBox2 is a stack of path segments, each ending in "shell\". Every remaining item is
         ' selected so SelectedItems returns them top-down. For example, "A\shell\" and "B\shell\"
         ' rebuild the path as root & "A\shell\B\shell\".
-        For i As Integer = 0 To CInt(sezv)
+        For i As Integer = 0 To ListBox2.Items.Count - 1
             ListBox2.SetSelected(i, True)
         Next i
         TextBox1.Text = "SOFTWARE\Classes\DesktopBackground\Shell\"
@@ -421,11 +419,9 @@ Public Class Form1
     ''' </summary>
     Private Sub ListBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListBox1.KeyDown
         If e.KeyData = Keys.Back Then
-            Dim sez As String = ListBox2.Items.Count - 1
-            ListBox2.SelectedIndex = CInt(sez)
+            ListBox2.SelectedIndex = ListBox2.Items.Count - 1
             ListBox2.Items.Remove(ListBox2.Text)
-            Dim sezv As String = ListBox2.Items.Count - 1
-            For i As Integer = 0 To CInt(sezv)
+            For i As Integer = 0 To ListBox2.Items.Count - 1
                 ListBox2.SetSelected(i, True)
             Next i
             TextBox1.Text = "SOFTWARE\Classes\DesktopBackground\Shell\"
