@@ -69,8 +69,7 @@ Public Class Form1
         ' for edit or delete here.
         ListBox1.Items.Remove("Display")
         ListBox1.Items.Remove("Personalize")
-        ' The string literal is converted to a number for this comparison.
-        If ListBox1.Items.Count = "0" Then
+        If ListBox1.Items.Count = 0 Then
             Label1.Text = "コマンドがありません。新規作成で追加できます。"
         Else
             Label1.Text = "コマンド一覧"
@@ -78,7 +77,7 @@ Public Class Form1
     End Sub
     Private Sub 削除ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 削除ToolStripMenuItem.Click
         ' An index of -1 means no item is selected.
-        If ListBox1.SelectedIndex = "-1" Then
+        If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コマンドを選択してください")
         Else
             Dim sido As String = TextBox1.Text & ListBox1.Text
@@ -99,7 +98,7 @@ Public Class Form1
                     ListBox1.Items.Remove("Display")
                     ListBox1.Items.Remove("Personalize")
                 Next
-                If ListBox1.Items.Count = "0" Then
+                If ListBox1.Items.Count = 0 Then
                     Label1.Text = "コマンドがありません。新規作成で追加できます。"
                 Else
                     Label1.Text = "コマンド一覧"
@@ -117,7 +116,7 @@ Public Class Form1
             ListBox1.Items.Remove("Display")
             ListBox1.Items.Remove("Personalize")
         Next
-        If ListBox1.Items.Count = "0" Then
+        If ListBox1.Items.Count = 0 Then
             Label1.Text = "コマンドがありません。新規作成で追加できます。"
         Else
             Label1.Text = "コマンド一覧"
@@ -137,7 +136,7 @@ Public Class Form1
         Dim SocSelData As String = TextBox1.Text & ListBox1.Text
         Dim BefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SelData, True)
         If BefSel IsNot Nothing Then
-            If ListBox1.SelectedIndex = "-1" Then
+            If ListBox1.SelectedIndex = -1 Then
             Else
                 Dim SocBefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SocSelData)
                 Dim SocIconName As String = SocBefSel.GetValue("Icon", "")
@@ -193,7 +192,7 @@ Public Class Form1
         Dim JSocSelData As String = TextBox1.Text & ListBox1.Text
         Dim aftBefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(aftSel, True)
         If aftBefSel IsNot Nothing Then
-            If ListBox1.SelectedIndex = "-1" Then
+            If ListBox1.SelectedIndex = -1 Then
             Else
                 Dim aftSocBefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(JSocSelData)
                 Dim aftSocIconName As String = aftSocBefSel.GetValue("Icon", "")
@@ -230,10 +229,10 @@ Public Class Form1
         End If
         ' The error is shown only when an item is selected but has neither a Command nor a shell
         ' subkey.
-        If BefSel Is Nothing And aftBefSel Is Nothing And Not ListBox1.SelectedIndex = "-1" Then
+        If BefSel Is Nothing And aftBefSel Is Nothing And Not ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コマンドデータとして認識できません。", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-        If ListBox1.SelectedIndex = "-1" Then
+        If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コマンドを選んでください。")
         End If
     End Sub
@@ -242,7 +241,7 @@ Public Class Form1
     ''' an information message instead.
     ''' </summary>
     Private Sub 以下の選択肢表示ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 以下の選択肢表示ToolStripMenuItem.Click
-        If ListBox1.SelectedIndex = "-1" Then
+        If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コマンドを選んでください")
         Else
             Dim selcom As String = TextBox1.Text & ListBox1.Text & "\" & "shell\"
@@ -260,7 +259,7 @@ Public Class Form1
                 ' TextBox1 changes only after the child key opened. It keeps its trailing
                 ' backslash, so later code can append names directly.
                 TextBox1.Text = selcom
-                If ListBox1.Items.Count = "0" Then
+                If ListBox1.Items.Count = 0 Then
                     Label1.Text = "コマンドがありません。新規作成で追加できます。"
                 Else
                     Label1.Text = "コマンド一覧"
@@ -285,7 +284,7 @@ Public Class Form1
         Next A
         ListBox1.Items.Remove("Display")
         ListBox1.Items.Remove("Personalize")
-        If ListBox1.Items.Count = "0" Then
+        If ListBox1.Items.Count = 0 Then
             Label1.Text = "コマンドがありません。新規作成で追加できます。"
         Else
             Label1.Text = "コマンド一覧"
@@ -329,7 +328,7 @@ Public Class Form1
         Next A
         ListBox1.Items.Remove("Display")
         ListBox1.Items.Remove("Personalize")
-        If ListBox1.Items.Count = "0" Then
+        If ListBox1.Items.Count = 0 Then
             Label1.Text = "コマンドがありません。新規作成で追加できます。"
         Else
             Label1.Text = "コマンド一覧"
@@ -347,7 +346,7 @@ Public Class Form1
     ''' "Command" subkey. This path never opens Form5.
     ''' </summary>
     Private Sub ListBox1_DoubleClick(sender As Object, e As EventArgs) Handles ListBox1.DoubleClick
-        If ListBox1.SelectedIndex = "-1" Then
+        If ListBox1.SelectedIndex = -1 Then
         Else
             Dim selcom As String = TextBox1.Text & ListBox1.Text & "\" & "shell\"
             Dim sel As RegistryKey = Registry.LocalMachine.OpenSubKey(selcom, True)
@@ -360,7 +359,7 @@ Public Class Form1
                     ListBox1.Items.Add(A)
                 Next A
                 TextBox1.Text = selcom
-                If ListBox1.Items.Count = "0" Then
+                If ListBox1.Items.Count = 0 Then
                     Label1.Text = "コマンドがありません。新規作成で追加できます。"
                 Else
                     Label1.Text = "コマンド一覧"
@@ -370,7 +369,7 @@ Public Class Form1
                 Dim SocSelData As String = TextBox1.Text & ListBox1.Text
                 Dim BefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SelData, True)
                 If BefSel IsNot Nothing Then
-                    If ListBox1.SelectedIndex = "-1" Then
+                    If ListBox1.SelectedIndex = -1 Then
                     Else
                         Dim SocBefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SocSelData)
                         Dim SocIconName As String = SocBefSel.GetValue("Icon", "")
@@ -437,7 +436,7 @@ Public Class Form1
             Next A
             ListBox1.Items.Remove("Display")
             ListBox1.Items.Remove("Personalize")
-            If ListBox1.Items.Count = "0" Then
+            If ListBox1.Items.Count = 0 Then
                 Label1.Text = "コマンドがありません。新規作成で追加できます。"
             Else
                 Label1.Text = "コマンド一覧"
@@ -446,7 +445,7 @@ Public Class Form1
         End If
         ' Not applies to the whole comparison, so this reads as an item being selected and the key
         ' being Enter.
-        If Not ListBox1.SelectedIndex = "-1" And e.KeyData = Keys.Enter Then
+        If Not ListBox1.SelectedIndex = -1 And e.KeyData = Keys.Enter Then
             Dim selcom As String = TextBox1.Text & ListBox1.Text & "\" & "shell\"
             Dim sel As RegistryKey = Registry.LocalMachine.OpenSubKey(selcom, True)
             If sel IsNot Nothing Then
@@ -458,7 +457,7 @@ Public Class Form1
                     ListBox1.Items.Add(A)
                 Next A
                 TextBox1.Text = selcom
-                If ListBox1.Items.Count = "0" Then
+                If ListBox1.Items.Count = 0 Then
                     Label1.Text = "コマンドがありません。新規作成で追加できます。"
                 Else
                     Label1.Text = "コマンド一覧"
@@ -468,7 +467,7 @@ Public Class Form1
                 Dim SocSelData As String = TextBox1.Text & ListBox1.Text
                 Dim BefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SelData, True)
                 If BefSel IsNot Nothing Then
-                    If ListBox1.SelectedIndex = "-1" Then
+                    If ListBox1.SelectedIndex = -1 Then
                     Else
                         Dim SocBefSel As RegistryKey = Registry.LocalMachine.OpenSubKey(SocSelData)
                         Dim SocIconName As String = SocBefSel.GetValue("Icon", "")
@@ -509,7 +508,7 @@ Public Class Form1
                 End If
             End If
         End If
-        If e.KeyData = Keys.Delete And Not ListBox1.SelectedIndex = "-1" Then
+        If e.KeyData = Keys.Delete And Not ListBox1.SelectedIndex = -1 Then
             Dim sido As String = TextBox1.Text & ListBox1.Text
             Dim KanryouCheck As DialogResult = MessageBox.Show(ListBox1.Text & "を削除しますか？", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If KanryouCheck = DialogResult.Yes Then
@@ -523,7 +522,7 @@ Public Class Form1
                     ListBox1.Items.Remove("Display")
                     ListBox1.Items.Remove("Personalize")
                 Next
-                If ListBox1.Items.Count = "0" Then
+                If ListBox1.Items.Count = 0 Then
                     Label1.Text = "コマンドがありません。新規作成で追加できます。"
                 Else
                     Label1.Text = "コマンド一覧"
