@@ -80,13 +80,13 @@ Public Class Form1
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コマンドを選択してください")
         Else
-            Dim sido As String = TextBox1.Text & ListBox1.Text
+            Dim SocSelData As String = TextBox1.Text & ListBox1.Text
             Dim KanryouCheck As DialogResult = MessageBox.Show(ListBox1.Text & "を削除しますか？", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If KanryouCheck = DialogResult.Yes Then
                 ' This deletes the entry with all nested submenus. Passing False means no
                 ' exception is raised if the key is already gone. Writing under LocalMachine needs
                 ' write access, or this call throws.
-                Registry.LocalMachine.DeleteSubKeyTree(sido, False)
+                Registry.LocalMachine.DeleteSubKeyTree(SocSelData, False)
                 ListBox1.Items.Clear()
                 Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
                 Dim SelPathName As String() = SelPath.GetSubKeyNames()
@@ -168,16 +168,16 @@ Public Class Form1
                 ' than creating it.
                 BefSel = Registry.LocalMachine.CreateSubKey(SelData)
                 ' The empty name reads the key's default value.
-                Dim iti As String = BefSel.GetValue("", "")
-                Dim kore As String = BefSel.GetValue("DelegateExecute", "")
+                Dim CommandData As String = BefSel.GetValue("", "")
+                Dim DelegateExecuteData As String = BefSel.GetValue("DelegateExecute", "")
                 ' TextBox3 shows the default value when only it is set, or DelegateExecute when
                 ' only that is set. When both are non-empty, no branch matches and TextBox3 keeps
                 ' whatever it held before.
-                If Not iti Is "" And kore Is "" Then
-                    Form2.TextBox3.Text = iti
-                ElseIf (Not kore Is Nothing And iti Is "") Then
-                    Form2.TextBox3.Text = kore
-                ElseIf iti Is "" And kore Is "" Then
+                If Not CommandData Is "" And DelegateExecuteData Is "" Then
+                    Form2.TextBox3.Text = CommandData
+                ElseIf (Not DelegateExecuteData Is Nothing And CommandData Is "") Then
+                    Form2.TextBox3.Text = DelegateExecuteData
+                ElseIf CommandData Is "" And DelegateExecuteData Is "" Then
                     Form2.TextBox3.Text = ""
                 End If
                 BefSel.Close()
@@ -395,13 +395,13 @@ Public Class Form1
                         SocBefSel.Close()
                         BefSel.Close()
                         BefSel = Registry.LocalMachine.CreateSubKey(SelData)
-                        Dim iti As String = BefSel.GetValue("", "")
-                        Dim kore As String = BefSel.GetValue("DelegateExecute", "")
-                        If Not iti Is "" And kore Is "" Then
-                            Form2.TextBox3.Text = iti
-                        ElseIf (Not kore Is Nothing And iti Is "") Then
-                            Form2.TextBox3.Text = kore
-                        ElseIf iti Is "" And kore Is "" Then
+                        Dim CommandData As String = BefSel.GetValue("", "")
+                        Dim DelegateExecuteData As String = BefSel.GetValue("DelegateExecute", "")
+                        If Not CommandData Is "" And DelegateExecuteData Is "" Then
+                            Form2.TextBox3.Text = CommandData
+                        ElseIf (Not DelegateExecuteData Is Nothing And CommandData Is "") Then
+                            Form2.TextBox3.Text = DelegateExecuteData
+                        ElseIf CommandData Is "" And DelegateExecuteData Is "" Then
                             Form2.TextBox3.Text = ""
                         End If
                         BefSel.Close()
@@ -493,13 +493,13 @@ Public Class Form1
                         SocBefSel.Close()
                         BefSel.Close()
                         BefSel = Registry.LocalMachine.CreateSubKey(SelData)
-                        Dim iti As String = BefSel.GetValue("", "")
-                        Dim kore As String = BefSel.GetValue("DelegateExecute", "")
-                        If Not iti Is "" And kore Is "" Then
-                            Form2.TextBox3.Text = iti
-                        ElseIf (Not kore Is Nothing And iti Is "") Then
-                            Form2.TextBox3.Text = kore
-                        ElseIf iti Is "" And kore Is "" Then
+                        Dim CommandData As String = BefSel.GetValue("", "")
+                        Dim DelegateExecuteData As String = BefSel.GetValue("DelegateExecute", "")
+                        If Not CommandData Is "" And DelegateExecuteData Is "" Then
+                            Form2.TextBox3.Text = CommandData
+                        ElseIf (Not DelegateExecuteData Is Nothing And CommandData Is "") Then
+                            Form2.TextBox3.Text = DelegateExecuteData
+                        ElseIf CommandData Is "" And DelegateExecuteData Is "" Then
                             Form2.TextBox3.Text = ""
                         End If
                         BefSel.Close()
@@ -509,10 +509,10 @@ Public Class Form1
             End If
         End If
         If e.KeyData = Keys.Delete And Not ListBox1.SelectedIndex = -1 Then
-            Dim sido As String = TextBox1.Text & ListBox1.Text
+            Dim SocSelData As String = TextBox1.Text & ListBox1.Text
             Dim KanryouCheck As DialogResult = MessageBox.Show(ListBox1.Text & "を削除しますか？", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If KanryouCheck = DialogResult.Yes Then
-                Registry.LocalMachine.DeleteSubKeyTree(sido, False)
+                Registry.LocalMachine.DeleteSubKeyTree(SocSelData, False)
                 ListBox1.Items.Clear()
                 Dim SelPath As RegistryKey = Registry.LocalMachine.OpenSubKey(TextBox1.Text, False)
                 Dim SelPathName As String() = SelPath.GetSubKeyNames()
