@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-''' <summary>Form1's own jobs: start, delete, refresh, tree navigation, the edit messages and help.</summary>
+''' <summary>Form1's own menu items and keys: start, delete, refresh, tree navigation, the edit messages and help.</summary>
 Public Class Form1Tests
     Inherits FormTest
 
